@@ -25,7 +25,7 @@ Public Class PelvaNia
 
     Dim strHelpPath As String = System.IO.Path.Combine(Application.StartupPath, "Help_for_FENMETRA_Servo.chm")
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PelvaNia_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FontSize = System.Windows.Forms.SystemInformation.MenuFont.Size()
         ' Only a rounded menu font size of exactly 15 selects the 125 layout. The 100 and 150
         ' cases keep the designer positions.
@@ -75,7 +75,7 @@ Public Class PelvaNia
         HelpProvider1.HelpNamespace = strHelpPath
     End Sub
 
-    Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs) Handles tbarStiffness.Scroll
+    Private Sub tbarStiffness_Scroll(sender As Object, e As EventArgs) Handles tbarStiffness.Scroll
         tboxSliderValue.Text = (tbarStiffness.Value / 10).ToString()
     End Sub
 
@@ -90,7 +90,7 @@ Public Class PelvaNia
             tbarStiffness.Minimum = 5
             tbarStiffness.Maximum = 60
             tbarStiffness.Value = 45
-            ' These positions must match the 125 layout set in Form1_Load, since unchecking
+            ' These positions must match the 125 layout set in PelvaNia_Load, since unchecking
             ' restores that layout.
             If TextSize = 125 Then
                 tbarStiffness.Width = 400

@@ -3,7 +3,7 @@
 
 Public Class PelvaNiaTests
 
-    ' The form as the program makes it: created, shown, so that Form1_Load runs.
+    ' The form as the program makes it: created, shown, so that PelvaNia_Load runs.
     Private Shared Function ShownForm() As Global.PelvaNia.PelvaNia
         Dim f As New Global.PelvaNia.PelvaNia()
         f.Show()
