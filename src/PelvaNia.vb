@@ -33,8 +33,8 @@ Public Class PelvaNia
         If TextSize = 125 Then
             lblSelectServo.Left = 410
             CBoxServoType.Left = 595
-            CBoxServoType.Font = New Font("Sans Serif MS", 8, FontStyle.Bold)
-            tboxTitle.Font = New Font("Sans Serif MS", 10, FontStyle.Bold)
+            CBoxServoType.Font = New Font("Microsoft Sans Serif", 8, FontStyle.Bold)
+            tboxTitle.Font = New Font("Microsoft Sans Serif", 10, FontStyle.Bold)
             tboxTitle.Left = 480
             PictureBox1.Left = 738
             tboxInertiaRatio.Left = 330
@@ -47,16 +47,16 @@ Public Class PelvaNia
             lblMinus.Left = 258
             lblPlus.Left = 625
             btnCalculate.Height = 45
-            btnCalculate.Font = New Font("Sans Serif MS", 8, FontStyle.Bold)
+            btnCalculate.Font = New Font("Microsoft Sans Serif", 8, FontStyle.Bold)
             tboxVelProp.Left = 305
             tboxVelInter.Left = 305
             tboxPosProp.Left = 305
             tboxPosInt.Left = 305
             tboxPosDer.Left = 305
             tboxErrorMessageVel.Width = 350
-            tboxErrorMessageVel.Font = New Font("Sans Serif MS", 10, FontStyle.Bold)
+            tboxErrorMessageVel.Font = New Font("Microsoft Sans Serif", 10, FontStyle.Bold)
             tboxErrorMessagePos.Width = 350
-            tboxErrorMessagePos.Font = New Font("Sans Serif MS", 10, FontStyle.Bold)
+            tboxErrorMessagePos.Font = New Font("Microsoft Sans Serif", 10, FontStyle.Bold)
             Me.Width = 950
         End If
         CBoxServoType.Text = "Select..."
